@@ -1,0 +1,322 @@
+Public Class Form1
+
+    Public c As Color = Color.Orange
+    Public x As Integer = 13
+    Public t As Decimal = x - 1
+    Public s As Integer = 170
+    Public l As Integer = 1
+
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+
+        ClearButtons()
+        ' Reset the clock for the current level. The level and target stay as the win handler left
+        ' them.
+        t = x
+        lblScore.Text = 0
+        lblTime.Text = x
+        Timer1.Enabled = True
+        Timer1.Start()
+        RandomMole()
+        btnStart.Text = "Restart level"
+    End Sub
+    Public Sub ClearButtons()
+        b1.BackColor = Color.Black
+        b1.Image = My.Resources.btnBlack
+        b2.BackColor = Color.Black
+
+        b3.BackColor = Color.Black
+
+        b4.BackColor = Color.Black
+
+        b5.BackColor = Color.Black
+
+        b6.BackColor = Color.Black
+
+        b7.BackColor = Color.Black
+
+        b2.Image = My.Resources.btnBlack
+        b3.Image = My.Resources.btnBlack
+        b4.Image = My.Resources.btnBlack
+        b5.Image = My.Resources.btnBlack
+        b6.Image = My.Resources.btnBlack
+        b7.Image = My.Resources.btnBlack
+    End Sub
+    Public Sub RandomMole()
+        Dim temp As Integer
+        Dim Generator As System.Random = New Random(Now.Millisecond)
+        ' The upper bound is exclusive, so Rand is 1 to 7, one value per button.
+        Dim Rand As Integer = Generator.Next(1, 8)
+        If Rand = temp Then
+            RandomMole()
+        End If
+        ' ClearButtons runs first, so only one button holds colour c. The click handlers treat
+        ' colour c as the live mole.
+        Select Case True
+            Case Rand = 1
+                ClearButtons()
+                b1.BackColor = c
+                b1.Image = My.Resources.mole
+
+            Case Rand = 2
+                ClearButtons()
+                b2.BackColor = c
+                b2.Image = My.Resources.mole
+
+            Case Rand = 3
+                ClearButtons()
+                b3.BackColor = c
+                b3.Image = My.Resources.mole
+            Case Rand = 4
+                ClearButtons()
+                b4.BackColor = c
+                b4.Image = My.Resources.mole
+
+            Case Rand = 5
+                ClearButtons()
+                b5.BackColor = c
+                b5.Image = My.Resources.mole
+
+            Case Rand = 6
+                ClearButtons()
+                b6.BackColor = c
+                b6.Image = My.Resources.mole
+
+            Case Rand = 7
+                ClearButtons()
+                b7.BackColor = c
+                b7.Image = My.Resources.mole
+
+        End Select
+        ' The win handler can stop the timer while a click handler is still running. That handler
+        ' then calls this method, so the mole just drawn is cleared again.
+        temp = Rand
+        If Timer1.Enabled = False Then
+            ClearButtons()
+        End If
+    End Sub
+
+    Private Sub b1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b1.Click
+        ' Clicks while the timer is stopped, between levels or after a loss, change neither score
+        ' nor mole.
+        If Timer1.Enabled = True Then
+            If b1.BackColor = c Then
+                Fire()
+                lblScore.Text = CInt(lblScore.Text) + 10
+
+            Else : lblScore.Text = CInt(lblScore.Text) - 10
+
+            End If
+            RandomMole()
+        End If
+    End Sub
+
+    Private Sub b2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b2.Click
+        If Timer1.Enabled = True Then
+            If b2.BackColor = c Then
+                Fire()
+                lblScore.Text = CInt(lblScore.Text) + 10
+
+            Else : lblScore.Text = CInt(lblScore.Text) - 10
+
+            End If
+            RandomMole()
+        End If
+    End Sub
+
+    Private Sub b3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b3.Click
+        If Timer1.Enabled = True Then
+            If b3.BackColor = c Then
+                Fire()
+                lblScore.Text = CInt(lblScore.Text) + 10
+
+            Else : lblScore.Text = CInt(lblScore.Text) - 10
+
+            End If
+            RandomMole()
+        End If
+    End Sub
+
+    Private Sub b4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b4.Click
+        If Timer1.Enabled = True Then
+            If b4.BackColor = c Then
+                Fire()
+                lblScore.Text = CInt(lblScore.Text) + 10
+
+            Else : lblScore.Text = CInt(lblScore.Text) - 10
+
+            End If
+            RandomMole()
+        End If
+    End Sub
+
+    Private Sub b5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b5.Click
+        If Timer1.Enabled = True Then
+            If b5.BackColor = c Then
+                Fire()
+                lblScore.Text = CInt(lblScore.Text) + 10
+
+            Else : lblScore.Text = CInt(lblScore.Text) - 10
+
+            End If
+            RandomMole()
+        End If
+    End Sub
+
+    Private Sub b6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b6.Click
+        If Timer1.Enabled = True Then
+            If b6.BackColor = c Then
+                Fire()
+                lblScore.Text = CInt(lblScore.Text) + 10
+
+            Else : lblScore.Text = CInt(lblScore.Text) - 10
+
+            End If
+            RandomMole()
+        End If
+    End Sub
+
+    Private Sub b7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b7.Click
+        If Timer1.Enabled = True Then
+            If b7.BackColor = c Then
+                Fire()
+                lblScore.Text = CInt(lblScore.Text) + 10
+
+            Else : lblScore.Text = CInt(lblScore.Text) - 10
+
+            End If
+            RandomMole()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The designer leaves Interval at the default of 100 ms, so subtracting 0.1 per tick makes t
+    ''' count seconds. For example, 13 counts down to 0 in 130 ticks, about 13 s.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If t < 9 Then
+            lblTime.ForeColor = Color.Red
+        Else : lblTime.ForeColor = Color.Lime
+        End If
+        ' The loss branch runs only when t equals exactly 0. Each level's start value and the 0.1
+        ' step must therefore land on 0.
+        If Not t = 0 Then
+            ' The value is shown before it is decremented, so the label reads x on the first tick.
+            lblTime.Text = t
+            t = Convert.ToDouble(t) - 0.1
+        Else
+            Timer1.Stop()
+            MsgBox("YOU LOSE!!!", , )
+            btnStart.Text = "Retry level"
+            ClearButtons()
+            lblScore.Text = 0
+            t = x
+            lblTime.Text = x
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Setting lblScore.Text raises this event synchronously, including from inside the click
+    ''' handlers. Assigning 0 below fires it again, but 0 matches neither branch.
+    ''' </summary>
+    Private Sub lblScore_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblScore.TextChanged
+        ' This check must come before the s check. Level 10's target is also 600, so the last
+        ' level ends the game instead of advancing l past 10.
+        If CDbl(lblScore.Text) = 600 Then
+            Timer1.Stop()
+            ClearButtons()
+
+            ' Repaint the label before MsgBox blocks, so the winning score is visible behind the
+            ' dialog.
+            lblScore.Refresh()
+
+            MsgBox("You beat the game! *Sam hands you cyber-cookie*", , )
+
+            btnStart.Text = "New Game"
+            lblScore.Text = 0
+            l = 1
+            x = 13
+            s = 170
+            lblTime.Text = x
+            Me.Text = "Whack-a-mole - Level " & l
+            Label1.Text = "Level " & l
+            Timer1.Enabled = False
+            ClearButtons()
+            lblTotalScore.Text = "Score to reach: " & s
+            Label2.Text = "Time limit: " & x
+        ElseIf CDbl(lblScore.Text) = s Then
+            Timer1.Stop()
+            ClearButtons()
+
+            lblScore.Refresh()
+            lblTime.Refresh()
+
+            MsgBox("You beat level " & l, , )
+
+            btnStart.Text = "Start Next level"
+            lblTime.ForeColor = Color.Lime
+            lblScore.Text = 0
+            l = l + 1
+            ' Each level sets its time limit x and its target s. Levels past 10 have no case, but
+            ' the 600 branch resets to level 1 first.
+            Select Case l
+                Case 2
+                    x = 15
+                    s = 210
+                Case 3
+                    x = 19
+                    s = 250
+                Case 4
+                    x = 20
+                    s = 270
+                Case 5
+                    x = 21
+                    s = 300
+                Case 6
+                    x = 25
+                    s = 360
+                Case 7
+                    x = 30
+                    s = 420
+                Case 8
+                    x = 32
+                    s = 490
+                Case 9
+                    x = 35
+                    s = 540
+                Case 10
+                    x = 39
+                    s = 600
+            End Select
+            t = x
+            lblTime.Text = x
+            Me.Text = "Whack-a-mole - Level " & l
+            Label1.Text = "Level " & l
+            Timer1.Enabled = False
+            ClearButtons()
+            lblTotalScore.Text = "Score to reach: " & s
+            Label2.Text = "Time limit: " & x
+        End If
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Overwrite the designer's placeholder text with level 1's values.
+        lblTotalScore.Text = "Score to reach: " & s
+        Label2.Text = "Time limit: " & x
+        lblTime.Text = x
+    End Sub
+
+    Sub Fire()
+        If CheckBox1.Checked Then
+            ' Background mode returns without waiting, so a hit does not block the UI.
+            My.Computer.Audio.Play(My.Resources.shottyfire1, AudioPlayMode.Background)
+        End If
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        MsgBox("Start a new game, then click on the moles to shoot them. Shooting a mole awards you ten points, missing subtracts ten. Score the specified number of points before the time is out and you win the level. Beat all ten to become the master of mole murdering.", , )
+    End Sub
+End Class
