@@ -69,4 +69,109 @@ Public Class GameTests
         Assert.Equal("Whack-a-mole - Level 1|Score to reach: 170|Time limit: 13|13", opened)
         Assert.True(exited)
     End Sub
+
+    <Fact>
+    Public Sub StartButtonStartsAndRestartsTheLevel()
+        game.btnStart.PerformClick()
+        HitMole(1)
+        PumpUntil(Function() game.lblTime.Text = "12.5")
+        game.btnStart.PerformClick()
+
+        Assert.Equal("0", game.lblScore.Text)
+        Assert.Equal("13", game.lblTime.Text)
+        Assert.Single(Holes(), Function(b) b.BackColor = game.c)
+        Assert.Equal("Restart level", game.btnStart.Text)
+    End Sub
+
+    <Fact>
+    Public Sub WhackScoresOnlyWhileTheClockRuns()
+        For Each hole In Holes()
+            hole.PerformClick()
+        Next
+        Assert.Equal("0", game.lblScore.Text)
+        Assert.DoesNotContain(Holes(), Function(b) b.BackColor = game.c)
+
+        game.btnStart.PerformClick()
+        HitMole(1)
+        Dim score = 10
+        For Each hole In Holes()
+            score += If(hole Is Mole(), 10, -10)
+            hole.PerformClick()
+            Assert.Equal(score.ToString(), game.lblScore.Text)
+        Next
+        Assert.Single(Holes(), Function(b) b.BackColor = game.c)
+    End Sub
+
+    <Fact>
+    Public Sub CountdownRunsOutIntoALoss()
+        game.btnStart.PerformClick()
+        PumpUntil(Function() game.lblTime.Text = "12.9")
+        PumpUntil(Function() game.lblTime.Text = "9")
+        Assert.Equal(Color.Lime, game.lblTime.ForeColor)
+        PumpUntil(Function() game.lblTime.Text = "8.9")
+        Assert.Equal(Color.Red, game.lblTime.ForeColor)
+        HitMole(1)
+
+        PumpUntil(Function() game.btnStart.Text = "Retry level")
+        Assert.Equal({"YOU LOSE!!!"}, dialogs)
+        Assert.False(game.Timer1.Enabled)
+        Assert.Equal("0", game.lblScore.Text)
+        Assert.Equal("13", game.lblTime.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ReachingTheTargetWinsTheLevel()
+        game.btnStart.PerformClick()
+        HitMole(17)
+
+        Assert.Equal({"You beat level 1"}, dialogs)
+        Assert.Equal("Time limit: 15", game.Label2.Text)
+        Assert.Equal("Score to reach: 210", game.lblTotalScore.Text)
+        Assert.Equal("Whack-a-mole - Level 2", game.Text)
+        Assert.Equal("Level 2", game.Label1.Text)
+        Assert.False(game.Timer1.Enabled)
+        Assert.DoesNotContain(Holes(), Function(b) b.BackColor = game.c)
+        Assert.Equal("Start Next level", game.btnStart.Text)
+    End Sub
+
+    <Fact>
+    Public Sub WinningLevelTenWinsTheGame()
+        game.l = 10
+        game.x = 39
+        game.s = 600
+        game.btnStart.PerformClick()
+        HitMole(60)
+
+        Assert.Equal({"You beat the game! *Sam hands you cyber-cookie*"}, dialogs)
+        Assert.Equal("New Game", game.btnStart.Text)
+        Assert.Equal("0", game.lblScore.Text)
+        Assert.Equal("Score to reach: 170", game.lblTotalScore.Text)
+        Assert.Equal("Time limit: 13", game.Label2.Text)
+        Assert.Equal("Whack-a-mole - Level 1", game.Text)
+        Assert.False(game.Timer1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ShotIsAWavAndHitsScoreWithSoundOnOrOff()
+        Dim header(11) As Byte
+        Whack_a_mole.My.Resources.shottyfire1.Read(header, 0, 12)
+        Assert.Equal("RIFF", Text.Encoding.ASCII.GetString(header, 0, 4))
+        Assert.Equal("WAVE", Text.Encoding.ASCII.GetString(header, 8, 4))
+        Using player As New Media.SoundPlayer(Whack_a_mole.My.Resources.shottyfire1)
+            player.Load()
+            Assert.True(player.IsLoadCompleted)
+        End Using
+
+        game.btnStart.PerformClick()
+        HitMole(1)
+        game.CheckBox1.Checked = False
+        HitMole(1)
+        Assert.Equal("20", game.lblScore.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HelpShowsTheRules()
+        game.Button2.PerformClick()
+        Assert.StartsWith("Start a new game, then click on the moles", Assert.Single(dialogs))
+    End Sub
 End Class
