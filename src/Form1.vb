@@ -42,12 +42,13 @@ Public Class Form1
         b7.Image = My.Resources.btnBlack
     End Sub
     Public Sub RandomMole()
-        Dim temp As Integer
-        Dim Generator As System.Random = New Random(Now.Millisecond)
+        Static temp As Integer
+        Static Generator As System.Random = New Random(Now.Millisecond)
         ' The upper bound is exclusive, so Rand is 1 to 7, one value per button.
         Dim Rand As Integer = Generator.Next(1, 8)
         If Rand = temp Then
             RandomMole()
+            Exit Sub
         End If
         ' ClearButtons runs first, so only one button holds colour c. The click handlers treat
         ' colour c as the live mole.
