@@ -1,19 +1,19 @@
 Public Class Form1
 
-    Public c As Color = Color.Orange
-    Public x As Integer = 13
-    Public t As Decimal = x - 1
-    Public s As Integer = 170
-    Public l As Integer = 1
+    Public moleColor As Color = Color.Orange
+    Public timeLimit As Integer = 13
+    Public timeLeft As Decimal = timeLimit - 1
+    Public targetScore As Integer = 170
+    Public level As Integer = 1
 
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
 
         ClearButtons()
         ' Reset the clock for the current level. The level and target stay as the win handler left
         ' them.
-        t = x
+        timeLeft = timeLimit
         lblScore.Text = 0
-        lblTime.Text = x
+        lblTime.Text = timeLimit
         Timer1.Enabled = True
         Timer1.Start()
         RandomMole()
@@ -42,55 +42,55 @@ Public Class Form1
         b7.Image = My.Resources.btnBlack
     End Sub
     Public Sub RandomMole()
-        Static temp As Integer
+        Static LastRand As Integer
         Static Generator As System.Random = New Random(Now.Millisecond)
         ' The upper bound is exclusive, so Rand is 1 to 7, one value per button.
         Dim Rand As Integer = Generator.Next(1, 8)
-        If Rand = temp Then
+        If Rand = LastRand Then
             RandomMole()
             Exit Sub
         End If
-        ' ClearButtons runs first, so only one button holds colour c. The click handlers treat
-        ' colour c as the live mole.
+        ' ClearButtons runs first, so only one button holds moleColor. The click handlers treat
+        ' moleColor as the live mole.
         Select Case True
             Case Rand = 1
                 ClearButtons()
-                b1.BackColor = c
+                b1.BackColor = moleColor
                 b1.Image = My.Resources.mole
 
             Case Rand = 2
                 ClearButtons()
-                b2.BackColor = c
+                b2.BackColor = moleColor
                 b2.Image = My.Resources.mole
 
             Case Rand = 3
                 ClearButtons()
-                b3.BackColor = c
+                b3.BackColor = moleColor
                 b3.Image = My.Resources.mole
             Case Rand = 4
                 ClearButtons()
-                b4.BackColor = c
+                b4.BackColor = moleColor
                 b4.Image = My.Resources.mole
 
             Case Rand = 5
                 ClearButtons()
-                b5.BackColor = c
+                b5.BackColor = moleColor
                 b5.Image = My.Resources.mole
 
             Case Rand = 6
                 ClearButtons()
-                b6.BackColor = c
+                b6.BackColor = moleColor
                 b6.Image = My.Resources.mole
 
             Case Rand = 7
                 ClearButtons()
-                b7.BackColor = c
+                b7.BackColor = moleColor
                 b7.Image = My.Resources.mole
 
         End Select
         ' The win handler can stop the timer while a click handler is still running. That handler
         ' then calls this method, so the mole just drawn is cleared again.
-        temp = Rand
+        LastRand = Rand
         If Timer1.Enabled = False Then
             ClearButtons()
         End If
@@ -100,7 +100,7 @@ Public Class Form1
         ' Clicks while the timer is stopped, between levels or after a loss, change neither score
         ' nor mole.
         If Timer1.Enabled = True Then
-            If b1.BackColor = c Then
+            If b1.BackColor = moleColor Then
                 Fire()
                 lblScore.Text = CInt(lblScore.Text) + 10
 
@@ -113,7 +113,7 @@ Public Class Form1
 
     Private Sub b2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b2.Click
         If Timer1.Enabled = True Then
-            If b2.BackColor = c Then
+            If b2.BackColor = moleColor Then
                 Fire()
                 lblScore.Text = CInt(lblScore.Text) + 10
 
@@ -126,7 +126,7 @@ Public Class Form1
 
     Private Sub b3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b3.Click
         If Timer1.Enabled = True Then
-            If b3.BackColor = c Then
+            If b3.BackColor = moleColor Then
                 Fire()
                 lblScore.Text = CInt(lblScore.Text) + 10
 
@@ -139,7 +139,7 @@ Public Class Form1
 
     Private Sub b4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b4.Click
         If Timer1.Enabled = True Then
-            If b4.BackColor = c Then
+            If b4.BackColor = moleColor Then
                 Fire()
                 lblScore.Text = CInt(lblScore.Text) + 10
 
@@ -152,7 +152,7 @@ Public Class Form1
 
     Private Sub b5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b5.Click
         If Timer1.Enabled = True Then
-            If b5.BackColor = c Then
+            If b5.BackColor = moleColor Then
                 Fire()
                 lblScore.Text = CInt(lblScore.Text) + 10
 
@@ -165,7 +165,7 @@ Public Class Form1
 
     Private Sub b6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b6.Click
         If Timer1.Enabled = True Then
-            If b6.BackColor = c Then
+            If b6.BackColor = moleColor Then
                 Fire()
                 lblScore.Text = CInt(lblScore.Text) + 10
 
@@ -178,7 +178,7 @@ Public Class Form1
 
     Private Sub b7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b7.Click
         If Timer1.Enabled = True Then
-            If b7.BackColor = c Then
+            If b7.BackColor = moleColor Then
                 Fire()
                 lblScore.Text = CInt(lblScore.Text) + 10
 
@@ -190,28 +190,29 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The designer leaves Interval at the default of 100 ms, so subtracting 0.1 per tick makes t
-    ''' count seconds. For example, 13 counts down to 0 in 130 ticks, about 13 s.
+    ''' The designer leaves Interval at the default of 100 ms, so subtracting 0.1 per tick makes
+    ''' timeLeft count seconds. For example, 13 counts down to 0 in 130 ticks, about 13 s.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        If t < 9 Then
+        If timeLeft < 9 Then
             lblTime.ForeColor = Color.Red
         Else : lblTime.ForeColor = Color.Lime
         End If
-        ' The loss branch runs only when t equals exactly 0. Each level's start value and the 0.1
-        ' step must therefore land on 0.
-        If Not t = 0 Then
-            ' The value is shown before it is decremented, so the label reads x on the first tick.
-            lblTime.Text = t
-            t = Convert.ToDouble(t) - 0.1
+        ' The loss branch runs only when timeLeft equals exactly 0. Each level's start value and the
+        ' 0.1 step must therefore land on 0.
+        If Not timeLeft = 0 Then
+            ' The value is shown before it is decremented, so the label reads timeLimit on the first
+            ' tick.
+            lblTime.Text = timeLeft
+            timeLeft = Convert.ToDouble(timeLeft) - 0.1
         Else
             Timer1.Stop()
             MsgBox("YOU LOSE!!!", , )
             btnStart.Text = "Retry level"
             ClearButtons()
             lblScore.Text = 0
-            t = x
-            lblTime.Text = x
+            timeLeft = timeLimit
+            lblTime.Text = timeLimit
         End If
     End Sub
 
@@ -220,8 +221,8 @@ Public Class Form1
     ''' handlers. Assigning 0 below fires it again, but 0 matches neither branch.
     ''' </summary>
     Private Sub lblScore_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblScore.TextChanged
-        ' This check must come before the s check. Level 10's target is also 600, so the last
-        ' level ends the game instead of advancing l past 10.
+        ' This check must come before the targetScore check. Level 10's target is also 600, so the
+        ' last level ends the game instead of advancing level past 10.
         If CDbl(lblScore.Text) = 600 Then
             Timer1.Stop()
             ClearButtons()
@@ -234,76 +235,76 @@ Public Class Form1
 
             btnStart.Text = "New Game"
             lblScore.Text = 0
-            l = 1
-            x = 13
-            s = 170
-            lblTime.Text = x
-            Me.Text = "Whack-a-mole - Level " & l
-            Label1.Text = "Level " & l
+            level = 1
+            timeLimit = 13
+            targetScore = 170
+            lblTime.Text = timeLimit
+            Me.Text = "Whack-a-mole - Level " & level
+            Label1.Text = "Level " & level
             Timer1.Enabled = False
             ClearButtons()
-            lblTotalScore.Text = "Score to reach: " & s
-            Label2.Text = "Time limit: " & x
-        ElseIf CDbl(lblScore.Text) = s Then
+            lblTotalScore.Text = "Score to reach: " & targetScore
+            Label2.Text = "Time limit: " & timeLimit
+        ElseIf CDbl(lblScore.Text) = targetScore Then
             Timer1.Stop()
             ClearButtons()
 
             lblScore.Refresh()
             lblTime.Refresh()
 
-            MsgBox("You beat level " & l, , )
+            MsgBox("You beat level " & level, , )
 
             btnStart.Text = "Start Next level"
             lblTime.ForeColor = Color.Lime
             lblScore.Text = 0
-            l = l + 1
-            ' Each level sets its time limit x and its target s. Levels past 10 have no case, but
+            level = level + 1
+            ' Each level sets its timeLimit and its targetScore. Levels past 10 have no case, but
             ' the 600 branch resets to level 1 first.
-            Select Case l
+            Select Case level
                 Case 2
-                    x = 15
-                    s = 210
+                    timeLimit = 15
+                    targetScore = 210
                 Case 3
-                    x = 19
-                    s = 250
+                    timeLimit = 19
+                    targetScore = 250
                 Case 4
-                    x = 20
-                    s = 270
+                    timeLimit = 20
+                    targetScore = 270
                 Case 5
-                    x = 21
-                    s = 300
+                    timeLimit = 21
+                    targetScore = 300
                 Case 6
-                    x = 25
-                    s = 360
+                    timeLimit = 25
+                    targetScore = 360
                 Case 7
-                    x = 30
-                    s = 420
+                    timeLimit = 30
+                    targetScore = 420
                 Case 8
-                    x = 32
-                    s = 490
+                    timeLimit = 32
+                    targetScore = 490
                 Case 9
-                    x = 35
-                    s = 540
+                    timeLimit = 35
+                    targetScore = 540
                 Case 10
-                    x = 39
-                    s = 600
+                    timeLimit = 39
+                    targetScore = 600
             End Select
-            t = x
-            lblTime.Text = x
-            Me.Text = "Whack-a-mole - Level " & l
-            Label1.Text = "Level " & l
+            timeLeft = timeLimit
+            lblTime.Text = timeLimit
+            Me.Text = "Whack-a-mole - Level " & level
+            Label1.Text = "Level " & level
             Timer1.Enabled = False
             ClearButtons()
-            lblTotalScore.Text = "Score to reach: " & s
-            Label2.Text = "Time limit: " & x
+            lblTotalScore.Text = "Score to reach: " & targetScore
+            Label2.Text = "Time limit: " & timeLimit
         End If
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Overwrite the designer's placeholder text with level 1's values.
-        lblTotalScore.Text = "Score to reach: " & s
-        Label2.Text = "Time limit: " & x
-        lblTime.Text = x
+        lblTotalScore.Text = "Score to reach: " & targetScore
+        Label2.Text = "Time limit: " & timeLimit
+        lblTime.Text = timeLimit
     End Sub
 
     Sub Fire()

@@ -43,7 +43,7 @@ Public Class GameTests
     End Function
 
     Private Function Mole() As Button
-        Return Holes().Single(Function(b) b.BackColor = game.c)
+        Return Holes().Single(Function(b) b.BackColor = game.moleColor)
     End Function
 
     Private Sub HitMole(ByVal times As Integer)
@@ -79,7 +79,7 @@ Public Class GameTests
 
         Assert.Equal("0", game.lblScore.Text)
         Assert.Equal("13", game.lblTime.Text)
-        Assert.Single(Holes(), Function(b) b.BackColor = game.c)
+        Assert.Single(Holes(), Function(b) b.BackColor = game.moleColor)
         Assert.Equal("Restart level", game.btnStart.Text)
     End Sub
 
@@ -89,7 +89,7 @@ Public Class GameTests
             hole.PerformClick()
         Next
         Assert.Equal("0", game.lblScore.Text)
-        Assert.DoesNotContain(Holes(), Function(b) b.BackColor = game.c)
+        Assert.DoesNotContain(Holes(), Function(b) b.BackColor = game.moleColor)
 
         game.btnStart.PerformClick()
         HitMole(1)
@@ -99,7 +99,7 @@ Public Class GameTests
             hole.PerformClick()
             Assert.Equal(score.ToString(), game.lblScore.Text)
         Next
-        Assert.Single(Holes(), Function(b) b.BackColor = game.c)
+        Assert.Single(Holes(), Function(b) b.BackColor = game.moleColor)
     End Sub
 
     <Fact>
@@ -130,15 +130,15 @@ Public Class GameTests
         Assert.Equal("Whack-a-mole - Level 2", game.Text)
         Assert.Equal("Level 2", game.Label1.Text)
         Assert.False(game.Timer1.Enabled)
-        Assert.DoesNotContain(Holes(), Function(b) b.BackColor = game.c)
+        Assert.DoesNotContain(Holes(), Function(b) b.BackColor = game.moleColor)
         Assert.Equal("Start Next level", game.btnStart.Text)
     End Sub
 
     <Fact>
     Public Sub WinningLevelTenWinsTheGame()
-        game.l = 10
-        game.x = 39
-        game.s = 600
+        game.level = 10
+        game.timeLimit = 39
+        game.targetScore = 600
         game.btnStart.PerformClick()
         HitMole(60)
 
