@@ -204,10 +204,10 @@ Public Class Form1
             ' The value is shown before it is decremented, so the label reads timeLimit on the first
             ' tick.
             lblTime.Text = timeLeft
-            timeLeft = Convert.ToDouble(timeLeft) - 0.1
+            timeLeft = timeLeft - 0.1
         Else
             Timer1.Stop()
-            MsgBox("YOU LOSE!!!", , )
+            MsgBox("YOU LOSE!!!")
             btnStart.Text = "Retry level"
             ClearButtons()
             lblScore.Text = 0
@@ -231,7 +231,7 @@ Public Class Form1
             ' dialog.
             lblScore.Refresh()
 
-            MsgBox("You beat the game! *Sam hands you cyber-cookie*", , )
+            MsgBox("You beat the game! *Sam hands you cyber-cookie*")
 
             btnStart.Text = "New Game"
             lblScore.Text = 0
@@ -252,7 +252,7 @@ Public Class Form1
             lblScore.Refresh()
             lblTime.Refresh()
 
-            MsgBox("You beat level " & level, , )
+            MsgBox("You beat level " & level)
 
             btnStart.Text = "Start Next level"
             lblTime.ForeColor = Color.Lime
@@ -319,6 +319,6 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        MsgBox("Start a new game, then click on the moles to shoot them. Shooting a mole awards you ten points, missing subtracts ten. Score the specified number of points before the time is out and you win the level. Beat all ten to become the master of mole murdering.", , )
+        MsgBox("Start a new game, then click on the moles to shoot them. Shooting a mole awards you ten points, missing subtracts ten. Score the specified number of points before the time is out and you win the level. Beat all ten to become the master of mole murdering.")
     End Sub
 End Class
